@@ -19,6 +19,7 @@ Public Class Song
             'I'm going to get all the info I need with TagLib.
             'Basically I will create the song with the TL
             mytaglib = TagLib.File.Create(filepath)
+            SongName.Text = IIf(mytaglib.Tag.Title <> "", mytaglib.Tag.Title, Path.GetFileNameWithoutExtension(filepath))
             SongTitle = SongName.Text
             SongAlbum = IIf(mytaglib.Tag.Album <> "", mytaglib.Tag.Album, "Unknown Album")
             Try
