@@ -25,6 +25,7 @@ Partial Class MainForm
         Me.components = New System.ComponentModel.Container()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.tunestoggle = New System.Windows.Forms.PictureBox()
+        Me.settingsbtn = New System.Windows.Forms.PictureBox()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.albumartpb = New System.Windows.Forms.PictureBox()
@@ -32,10 +33,12 @@ Partial Class MainForm
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.songart1btn = New AirMusic.ExButton()
+        Me.fullscreenbtn = New AirMusic.ExButton()
         Me.AxWindowsMediaPlayer1 = New AxWMPLib.AxWindowsMediaPlayer()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1.SuspendLayout()
         CType(Me.tunestoggle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.settingsbtn, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -47,6 +50,7 @@ Partial Class MainForm
         '
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(35, 35, 35)
         Me.Panel1.Controls.Add(Me.tunestoggle)
+        Me.Panel1.Controls.Add(Me.settingsbtn)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -63,6 +67,17 @@ Partial Class MainForm
         Me.tunestoggle.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.tunestoggle.TabIndex = 0
         Me.tunestoggle.TabStop = False
+        '
+        'settingsbtn
+        '
+        Me.settingsbtn.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.settingsbtn.Image = Global.AirMusic.My.Resources.Resources.cog
+        Me.settingsbtn.Location = New System.Drawing.Point(48, 6)
+        Me.settingsbtn.Name = "settingsbtn"
+        Me.settingsbtn.Size = New System.Drawing.Size(32, 32)
+        Me.settingsbtn.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.settingsbtn.TabIndex = 1
+        Me.settingsbtn.TabStop = False
         '
         'SplitContainer1
         '
@@ -83,6 +98,7 @@ Partial Class MainForm
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label2)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label3)
         Me.SplitContainer1.Panel2.Controls.Add(Me.songart1btn)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.fullscreenbtn)
         Me.SplitContainer1.Panel2.Controls.Add(Me.AxWindowsMediaPlayer1)
         Me.SplitContainer1.Panel2Collapsed = True
         Me.SplitContainer1.Size = New System.Drawing.Size(884, 557)
@@ -168,6 +184,28 @@ Partial Class MainForm
         Me.songart1btn.UseVisualStyleBackColor = True
         Me.songart1btn.Visible = False
         '
+        'fullscreenbtn
+        '
+        Me.fullscreenbtn.CornerRadius = 0
+        Me.fullscreenbtn.Font = New System.Drawing.Font("Segoe UI", 9.5!)
+        Me.fullscreenbtn.ForeColor = System.Drawing.Color.White
+        Me.fullscreenbtn.HoverBorder = System.Drawing.Color.Transparent
+        Me.fullscreenbtn.HoverColor1 = System.Drawing.SystemColors.Highlight
+        Me.fullscreenbtn.HoverColor2 = System.Drawing.SystemColors.HotTrack
+        Me.fullscreenbtn.Location = New System.Drawing.Point(10, 517)
+        Me.fullscreenbtn.MouseDownBorder = System.Drawing.Color.Transparent
+        Me.fullscreenbtn.MouseDownColor1 = System.Drawing.SystemColors.HotTrack
+        Me.fullscreenbtn.MouseDownColor2 = System.Drawing.SystemColors.HotTrack
+        Me.fullscreenbtn.Name = "fullscreenbtn"
+        Me.fullscreenbtn.NormalBorder = System.Drawing.Color.Transparent
+        Me.fullscreenbtn.NormalColor1 = System.Drawing.SystemColors.Highlight
+        Me.fullscreenbtn.NormalColor2 = System.Drawing.SystemColors.Highlight
+        Me.fullscreenbtn.Size = New System.Drawing.Size(100, 30)
+        Me.fullscreenbtn.TabIndex = 6
+        Me.fullscreenbtn.Text = "Fullscreen"
+        Me.fullscreenbtn.UserPainted = False
+        Me.fullscreenbtn.UseVisualStyleBackColor = True
+        '
         'AxWindowsMediaPlayer1
         '
         Me.AxWindowsMediaPlayer1.Location = New System.Drawing.Point(0, 0)
@@ -195,6 +233,7 @@ Partial Class MainForm
         Me.Text = "AirMusic"
         Me.Panel1.ResumeLayout(False)
         CType(Me.tunestoggle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.settingsbtn, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SplitContainer1.Panel1.ResumeLayout(False)
         Me.SplitContainer1.Panel2.ResumeLayout(False)
         CType(Me.SplitContainer1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -212,6 +251,8 @@ Partial Class MainForm
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents songart1btn As AirMusic.ExButton
+    Friend WithEvents settingsbtn As System.Windows.Forms.PictureBox
+    Friend WithEvents fullscreenbtn As AirMusic.ExButton
     Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

@@ -1,13 +1,35 @@
 Public Class MainForm
     Public CurrentFilePath As String
     Public CurrentSong As Song
+    ' Where the window stood before it went full screen.
+    Private windowedBounds As Rectangle
 
     Private Shared ReadOnly AudioExtensions() As String = {".mp3", ".m4a", ".wma", ".wav", ".flac"}
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AxWindowsMediaPlayer1.settings.rate = My.Settings.SpeedRate
+        SplitContainer1.Panel2.BackgroundImage = Settings.GetBackground()
         AddHandler SplitContainer1.Panel2.Resize, AddressOf PositionButtons
         GetMusic()
+    End Sub
+
+    ''' <summary>
+    ''' With OpenLast on, asks whether to reopen the song that was loaded when AirMusic last closed.
+    ''' </summary>
+    Private Sub MainForm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If Not My.Settings.OpenLast Then Exit Sub
+        For Each row As Song In FlowLayoutPanel1.Controls
+            If row.SongFilePath = My.Settings.LastSong Then
+                If MsgBox("Reopen your last song, " & row.SongTitle & "?", MsgBoxStyle.YesNo, "AirMusic") = MsgBoxResult.Yes Then
+                    row.MySongClick(False)
+                End If
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        My.Settings.LastSong = CurrentFilePath
     End Sub
 
     ''' <summary>
@@ -43,6 +65,7 @@ Public Class MainForm
         Label2.SetBounds(10, Label1.Bottom, view.Width - 20, Label2.Height)
         Label3.SetBounds(10, Label2.Bottom, view.Width - 20, Label3.Height)
         songart1btn.Location = New Point(view.Width - songart1btn.Width - 10, view.Height - songart1btn.Height - 10)
+        fullscreenbtn.Location = New Point(10, view.Height - fullscreenbtn.Height - 10)
     End Sub
 
     Private Sub tunestoggle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tunestoggle.Click
@@ -55,6 +78,31 @@ Public Class MainForm
             SplitContainer1.Panel2Collapsed = False
             tunestoggle.Image = My.Resources.list_gray
             PositionButtons()
+        End If
+    End Sub
+
+    Private Sub settingsbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settingsbtn.Click
+        Using dialog As New Settings(Me)
+            dialog.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' With usewmpfs the player goes full screen; otherwise the window does, without a border, and the
+    ''' same control brings it back.
+    ''' </summary>
+    Private Sub fullscreenbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fullscreenbtn.Click
+        If My.Settings.usewmpfs Then
+            AxWindowsMediaPlayer1.fullScreen = True
+        ElseIf FormBorderStyle = FormBorderStyle.None Then
+            FormBorderStyle = FormBorderStyle.Sizable
+            Bounds = windowedBounds
+            Panel1.Visible = True
+        Else
+            windowedBounds = Bounds
+            Panel1.Visible = False
+            FormBorderStyle = FormBorderStyle.None
+            Bounds = Screen.FromControl(Me).Bounds
         End If
     End Sub
 

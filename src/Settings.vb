@@ -71,7 +71,7 @@ Public Class Settings
         End Select
     End Sub
 
-    Public Function GetBackground() As Image
+    Public Shared Function GetBackground() As Image
         Dim Ret As System.Drawing.Image
         ' Names are matched ignoring case, and any unknown name falls back to the earth image.
         Select Case My.Settings.background.ToLower

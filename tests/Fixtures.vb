@@ -19,6 +19,7 @@ Module Fixtures
     ''' <summary>Resets the saved settings and points the Music folder at a new empty folder.</summary>
     Public Function FreshStart() As String
         Saved.Reset()
+        Saved.FilePaths.Clear()
         Dim music As String = NewFolder()
         Environment.SetEnvironmentVariable("XDG_MUSIC_DIR", music)
         Return music
@@ -53,31 +54,49 @@ Module Fixtures
 
     ''' <summary>Raises a control's event through its protected On method, as the mouse does.</summary>
     Public Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal args As EventArgs)
-        GetType(Control).GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+        target.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
     End Sub
 
     Public Sub Click(ByVal target As Control)
         Raise(target, "OnClick", EventArgs.Empty)
     End Sub
 
-    ''' <summary>Answers the next message box shown on this thread with the button of that text.</summary>
-    Public Sub AnswerNextMessageBox(ByVal answer As String)
+    ''' <summary>Runs act on the next open form that fits, from this thread's message loop, as in a modal dialog.</summary>
+    Public Sub WhenShown(ByVal fits As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim poll As New Timer With {.Interval = 50}
         AddHandler poll.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms
-                    If box.GetType().Name = "MessageBoxForm" Then
-                        For Each button As Button In box.Controls.OfType(Of Button)()
-                            If button.Text.Replace("&", "") = answer Then
-                                poll.Dispose()
-                                button.PerformClick()
-                                Exit Sub
-                            End If
-                        Next
-                    End If
-                Next
+                Dim shown As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(fits)
+                If shown IsNot Nothing Then
+                    poll.Dispose()
+                    act(shown)
+                End If
             End Sub
         poll.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box with the button of that text, and keeps what it said.</summary>
+    Public Function AnswerNextMessageBox(ByVal answer As String) As Text.StringBuilder
+        Dim said As New Text.StringBuilder()
+        WhenShown(Function(f) f.GetType().Name = "MessageBoxForm",
+                  Sub(box)
+                      said.Append(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                      box.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = answer).PerformClick()
+                  End Sub)
+        Return said
+    End Function
+
+    ''' <summary>Opens Settings from the main window's cog; act runs while the dialog is open.</summary>
+    Public Sub WithSettings(ByVal frm As Global.AirMusic.MainForm, ByVal act As Action(Of Global.AirMusic.Settings))
+        WhenShown(Function(f) TypeOf f Is Global.AirMusic.Settings, Sub(dialog) act(CType(dialog, Global.AirMusic.Settings)))
+        Click(frm.settingsbtn)
+    End Sub
+
+    Public Sub PumpUntil(ByVal done As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(5)
+        While Not done() AndAlso Now < until
+            Application.DoEvents()
+        End While
     End Sub
 
     Public Function Rows(ByVal frm As Global.AirMusic.MainForm) As List(Of Global.AirMusic.Song)

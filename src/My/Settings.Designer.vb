@@ -89,6 +89,17 @@ Namespace My
                 Me("background") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public Property LastSong() As String
+            Get
+                Return CType(Me("LastSong"), String)
+            End Get
+            Set(value As String)
+                Me("LastSong") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
