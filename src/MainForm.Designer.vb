@@ -26,6 +26,7 @@ Partial Class MainForm
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.tunestoggle = New System.Windows.Forms.PictureBox()
         Me.settingsbtn = New System.Windows.Forms.PictureBox()
+        Me.allartbtn = New AirMusic.ExButton()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.albumartpb = New System.Windows.Forms.PictureBox()
@@ -51,6 +52,7 @@ Partial Class MainForm
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(35, 35, 35)
         Me.Panel1.Controls.Add(Me.tunestoggle)
         Me.Panel1.Controls.Add(Me.settingsbtn)
+        Me.Panel1.Controls.Add(Me.allartbtn)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -78,6 +80,28 @@ Partial Class MainForm
         Me.settingsbtn.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.settingsbtn.TabIndex = 1
         Me.settingsbtn.TabStop = False
+        '
+        'allartbtn
+        '
+        Me.allartbtn.CornerRadius = 0
+        Me.allartbtn.Font = New System.Drawing.Font("Segoe UI", 9.5!)
+        Me.allartbtn.ForeColor = System.Drawing.Color.White
+        Me.allartbtn.HoverBorder = System.Drawing.Color.Transparent
+        Me.allartbtn.HoverColor1 = System.Drawing.SystemColors.Highlight
+        Me.allartbtn.HoverColor2 = System.Drawing.SystemColors.HotTrack
+        Me.allartbtn.Location = New System.Drawing.Point(90, 8)
+        Me.allartbtn.MouseDownBorder = System.Drawing.Color.Transparent
+        Me.allartbtn.MouseDownColor1 = System.Drawing.SystemColors.HotTrack
+        Me.allartbtn.MouseDownColor2 = System.Drawing.SystemColors.HotTrack
+        Me.allartbtn.Name = "allartbtn"
+        Me.allartbtn.NormalBorder = System.Drawing.Color.Transparent
+        Me.allartbtn.NormalColor1 = System.Drawing.SystemColors.Highlight
+        Me.allartbtn.NormalColor2 = System.Drawing.SystemColors.Highlight
+        Me.allartbtn.Size = New System.Drawing.Size(140, 28)
+        Me.allartbtn.TabIndex = 2
+        Me.allartbtn.Text = "Download All Art"
+        Me.allartbtn.UserPainted = False
+        Me.allartbtn.UseVisualStyleBackColor = True
         '
         'SplitContainer1
         '
@@ -253,6 +277,7 @@ Partial Class MainForm
     Friend WithEvents songart1btn As AirMusic.ExButton
     Friend WithEvents settingsbtn As System.Windows.Forms.PictureBox
     Friend WithEvents fullscreenbtn As AirMusic.ExButton
+    Friend WithEvents allartbtn As AirMusic.ExButton
     Friend WithEvents AxWindowsMediaPlayer1 As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 End Class

@@ -106,6 +106,18 @@ Public Class MainForm
         End If
     End Sub
 
+    Private Sub songart1btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles songart1btn.Click
+        Dim downloader As New ArtDownloader(Me)
+        downloader.Show(Me)
+        downloader.GetArtworkFromSong(CurrentSong)
+    End Sub
+
+    Private Sub allartbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles allartbtn.Click
+        Dim downloader As New ArtDownloader(Me)
+        downloader.Show(Me)
+        downloader.GetAllArtwork()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If CurrentSong IsNot Nothing Then
             Label3.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString

@@ -35,6 +35,7 @@ Public Class Song
                     Dim tempbit As System.Drawing.Bitmap = CType(AlbumArtwork.Image, System.Drawing.Bitmap)
                     Try
                         Dim bin As Byte() = MainForm.imageToByteArray(tempbit)
+                        Directory.CreateDirectory(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum)
                         System.IO.File.WriteAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png", bin)
                     Catch ex As System.IO.IOException
                     Catch ex As Runtime.InteropServices.ExternalException
@@ -44,7 +45,7 @@ Public Class Song
                     Try
                         'Check if it exists
                         If System.IO.File.Exists(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png") Then
-                            AlbumArtwork.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png")
+                            AlbumArtwork.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png")))
                         End If
                     Catch ex As Exception
                         AlbumArtwork.Image = My.Resources.default_album_cover2
@@ -85,11 +86,16 @@ Public Class Song
             Dim request = DirectCast(WebRequest.Create("http://artwork-lookup.example/ipfal?album=" & SongAlbum.Replace(" ", "+").Replace("'", "") & "&artist=" & SongArtist.Replace(" ", "+").Replace("'", "")), HttpWebRequest)
             request.Timeout = 5000
             Dim response = DirectCast(request.GetResponse(), HttpWebResponse)
-            Dim responseStream = response.GetResponseStream()
+            ' Read the image whole and close the response, so that its connection is free for the next song.
+            Dim responseStream As New MemoryStream()
+            response.GetResponseStream().CopyTo(responseStream)
+            response.Close()
+            responseStream.Position = 0
             AlbumArtwork.Image = System.Drawing.Image.FromStream(responseStream)
             Dim tempbit As System.Drawing.Bitmap = CType(AlbumArtwork.Image, System.Drawing.Bitmap)
             Try
                 Dim bin As Byte() = MainForm.imageToByteArray(tempbit)
+                Directory.CreateDirectory(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum)
                 System.IO.File.WriteAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png", bin)
                 SongArtwork = AlbumArtwork.Image
             Catch ex As System.IO.IOException
