@@ -18,10 +18,6 @@ Public Class ArtworkTests
         Return IO.Path.Combine(Application.StartupPath, "artwork", artist, album, "image.png")
     End Function
 
-    Private Shared Function Colour(ByVal image As Image) As Integer
-        Return CType(image, Bitmap).GetPixel(image.Width \ 2, image.Height \ 2).ToArgb()
-    End Function
-
     Private Shared Function NewArtist() As String
         Return "Artist " & Guid.NewGuid().ToString("N")
     End Function

@@ -44,6 +44,11 @@ Module Fixtures
         file.Dispose()
     End Sub
 
+    ''' <summary>The colour at the centre of an image, for telling plain fills apart.</summary>
+    Public Function Colour(ByVal image As Image) As Integer
+        Return CType(image, Bitmap).GetPixel(image.Width \ 2, image.Height \ 2).ToArgb()
+    End Function
+
     Public Function Plain(ByVal colour As Color, Optional ByVal size As Integer = 8) As Bitmap
         Dim image As New Bitmap(size, size)
         Using g As Graphics = Graphics.FromImage(image)

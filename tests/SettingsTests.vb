@@ -2,10 +2,6 @@ Imports AirMusic
 Imports Images = AirMusic.My.Resources.Resources
 
 Public Class SettingsTests
-    Private Shared Function Colour(ByVal image As Image) As Integer
-        Return CType(image, Bitmap).GetPixel(1, 1).ToArgb()
-    End Function
-
     <Fact>
     Public Sub OpenSettingsShowsWhatIsSaved()
         Dim music As String = FreshStart()
