@@ -19,8 +19,8 @@ Public Class Song
             'I'm going to get all the info I need with TagLib.
             'Basically I will create the song with the TL
             mytaglib = TagLib.File.Create(filepath)
-            SongName.Text = IIf(mytaglib.Tag.Title <> "", mytaglib.Tag.Title, Path.GetFileNameWithoutExtension(filepath))
-            SongTitle = SongName.Text
+            SongTitle = IIf(mytaglib.Tag.Title <> "", mytaglib.Tag.Title, Path.GetFileNameWithoutExtension(filepath))
+            SongName.Text = SongTitle
             SongAlbum = IIf(mytaglib.Tag.Album <> "", mytaglib.Tag.Album, "Unknown Album")
             Try
                 SongArtist = IIf(mytaglib.Tag.Performers.Count > 0, mytaglib.Tag.Performers(0), "Unknown Artist")
@@ -83,7 +83,7 @@ Public Class Song
 
     Public Sub GetAlbumArtwork()
         Try
-            Dim request = DirectCast(WebRequest.Create("http://artwork-lookup.example/ipfal?album=" & SongAlbum.Replace(" ", "+").Replace("'", "") & "&artist=" & SongArtist.Replace(" ", "+").Replace("'", "")), HttpWebRequest)
+            Dim request = DirectCast(WebRequest.Create("http://artwork-lookup.example/ipfal?album=" & WebUtility.UrlEncode(SongAlbum.Replace("'", "")) & "&artist=" & WebUtility.UrlEncode(SongArtist.Replace("'", ""))), HttpWebRequest)
             request.Timeout = 5000
             Dim response = DirectCast(request.GetResponse(), HttpWebResponse)
             ' Read the image whole and close the response, so that its connection is free for the next song.
@@ -92,12 +92,12 @@ Public Class Song
             response.Close()
             responseStream.Position = 0
             AlbumArtwork.Image = System.Drawing.Image.FromStream(responseStream)
+            SongArtwork = AlbumArtwork.Image
             Dim tempbit As System.Drawing.Bitmap = CType(AlbumArtwork.Image, System.Drawing.Bitmap)
             Try
                 Dim bin As Byte() = MainForm.imageToByteArray(tempbit)
                 Directory.CreateDirectory(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum)
                 System.IO.File.WriteAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png", bin)
-                SongArtwork = AlbumArtwork.Image
             Catch ex As System.IO.IOException
             Catch ex As Runtime.InteropServices.ExternalException
             Catch ex As NullReferenceException

@@ -17,7 +17,7 @@ Public Class MainFormTests
     Public Sub SongListHoldsEveryAudioFileOfEachFolderOnce()
         Dim music As String = FreshStart()
         Dim extra As String = NewFolder()
-        WriteSong(IO.Path.Combine(music, "one.wav"), "Tagged Title", "Artist A", "Album A")
+        WriteSong(IO.Path.Combine(music, "one.wav"), "A Tagged Title Longer Than Twenty", "Artist A", "Album A")
         WriteSong(IO.Path.Combine(music, "deep", "nested", "untitled song.wav"), Nothing, Nothing, Nothing)
         WriteSong(IO.Path.Combine(extra, "three.wav"), "Third", "Artist C", "Album C")
         IO.File.WriteAllText(IO.Path.Combine(extra, "notes.txt"), "not a song")
@@ -27,7 +27,8 @@ Public Class MainFormTests
             frm.Show()
             frm.GetMusic()
             Dim titles = Rows(frm).Select(Function(r) r.SongName.Text & " | " & r.ArtistAlbumString.Text).OrderBy(Function(t) t).ToList()
-            Assert.Equal({"Tagged Title | Artist A - Album A", "Third | Artist C - Album C", "untitled song | Unknown Artist - Unknown Album"}, titles)
+            Assert.Contains(Rows(frm), Function(r) r.SongTitle = "A Tagged Title Longer Than Twenty")
+            Assert.Equal({"A Tagged Title Longe... | Artist A - Album A", "Third | Artist C - Album C", "untitled song | Unknown Artist - Unknown Album"}, titles)
         End Using
     End Sub
 
