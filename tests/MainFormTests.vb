@@ -51,11 +51,7 @@ Public Class MainFormTests
             Assert.Equal(New Size(400, 400), frm.albumartpb.Image.Size)
             Assert.NotNull(row.PictureBox1.Image)
             Assert.All(Rows(frm).Where(Function(r) r IsNot row), Sub(r) Assert.Null(r.PictureBox1.Image))
-            Threading.Thread.Sleep(1200)
-            Dim until As Date = Now.AddSeconds(0.6)
-            While Now < until
-                Application.DoEvents()
-            End While
+            PumpUntil(Function() frm.Label3.Text <> "00:00")
             Assert.Equal("00:01", frm.Label3.Text)
         End Using
     End Sub
