@@ -23,9 +23,7 @@ Public Class ArtDownloader
       For Each sng As Song In myfrm.FlowLayoutPanel1.Controls
          indexnum += 1
          Try
-            ' Equals indexnum, so the bar moves one step per song: the 3rd of 10 gives 3/10*10 =
-            ' 3.
-            ProgressBar1.Value = CInt((indexnum / totalnum) * totalnum)
+            ProgressBar1.Value = indexnum
             Label1.Text = "Downloading..." + sng.SongName.Text
             Refresh()
             Invalidate()
