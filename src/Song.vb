@@ -32,9 +32,8 @@ Public Class Song
                 If mytaglib.Tag.Pictures.Length >= 1 Then
                     Dim bin1 As Byte() = mytaglib.Tag.Pictures(0).Data.Data
                     AlbumArtwork.Image = System.Drawing.Image.FromStream(New MemoryStream(bin1)).GetThumbnailImage(100, 100, Nothing, IntPtr.Zero)
-                    Dim tempbit As System.Drawing.Bitmap = CType(AlbumArtwork.Image, System.Drawing.Bitmap)
                     Try
-                        Dim bin As Byte() = MainForm.imageToByteArray(tempbit)
+                        Dim bin As Byte() = MainForm.imageToByteArray(AlbumArtwork.Image)
                         Directory.CreateDirectory(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum)
                         System.IO.File.WriteAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png", bin)
                     Catch ex As System.IO.IOException
@@ -93,9 +92,8 @@ Public Class Song
             responseStream.Position = 0
             AlbumArtwork.Image = System.Drawing.Image.FromStream(responseStream)
             SongArtwork = AlbumArtwork.Image
-            Dim tempbit As System.Drawing.Bitmap = CType(AlbumArtwork.Image, System.Drawing.Bitmap)
             Try
-                Dim bin As Byte() = MainForm.imageToByteArray(tempbit)
+                Dim bin As Byte() = MainForm.imageToByteArray(AlbumArtwork.Image)
                 Directory.CreateDirectory(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum)
                 System.IO.File.WriteAllBytes(Application.StartupPath & "\artwork\" & SongArtist & "\" & SongAlbum & "\image.png", bin)
             Catch ex As System.IO.IOException
