@@ -254,9 +254,9 @@ Public Class Song
     End Sub
 
     Public Sub UnSelectOtherSongs()
-        For Each tid As Song In myfrm.FlowLayoutPanel1.Controls
-            If tid IsNot Me Then
-                tid.PictureBox1.Image = Nothing
+        For Each sng As Song In myfrm.FlowLayoutPanel1.Controls
+            If sng IsNot Me Then
+                sng.PictureBox1.Image = Nothing
             End If
         Next
 
